@@ -157,6 +157,13 @@ unsigned short PIODA_InputByte(unsigned int address)
     return cards[card].running & 1;
 }
 
+static void add_ns(struct timespec *time, long long ns)
+{
+    ns += time->tv_nsec;
+    time->tv_sec += ns / 1000000000;
+    time->tv_nsec = ns % 1000000000;
+}
+
 static int event_exists(int handle)
 {
     return handle > 0 && handle <= MAX_EVENTS && events[handle - 1].used;
@@ -169,9 +176,7 @@ static void *interrupts(void *unused)
     pthread_mutex_lock(&lock);
     clock_gettime(CLOCK_REALTIME, &next);
     while (installed) {
-        next.tv_nsec += interrupt_period_ns;
-        next.tv_sec += next.tv_nsec / 1000000000;
-        next.tv_nsec %= 1000000000;
+        add_ns(&next, interrupt_period_ns);
         while (installed && pthread_cond_timedwait(&changed, &lock, &next) != ETIMEDOUT)
             ;
         if (installed && event_exists(interrupt_event)) {
@@ -254,8 +259,7 @@ unsigned int WaitForSingleObject(int handle, unsigned int milliseconds)
     unsigned int result = WAIT_OBJECT_0;
 
     clock_gettime(CLOCK_REALTIME, &deadline);
-    deadline.tv_sec += milliseconds / 1000 + (deadline.tv_nsec + milliseconds % 1000 * 1000000L) / 1000000000;
-    deadline.tv_nsec = (deadline.tv_nsec + milliseconds % 1000 * 1000000L) % 1000000000;
+    add_ns(&deadline, milliseconds * 1000000LL);
     pthread_mutex_lock(&lock);
     while (event_exists(handle) && !events[handle - 1].signalled && result == WAIT_OBJECT_0)
         if (milliseconds == INFINITE)
