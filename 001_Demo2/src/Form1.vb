@@ -89,7 +89,7 @@ Friend Class Form1
 
             eTotalBoards.Text = wTotalBoards
             nudActive.Minimum = 0
-            nudActive.Maximum = wTotalBoards - 1
+            nudActive.Maximum = Math.Max(wTotalBoards - 1, 0)
             eSelectBoard.Text = Str(nudActive.Value)
             cbxChannel.SelectedIndex = 0
 

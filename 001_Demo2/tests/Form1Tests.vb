@@ -65,6 +65,7 @@ Public Class Form1Tests
             Dim texts = ShowClosingMessageBoxes(form)
             Assert.Equal({"Search Card Error!!" & Chr(13) & "Error Code: 20"}, texts)
             Assert.Equal("0", form.eTotalBoards.Text)
+            Assert.Equal(" 0", form.eSelectBoard.Text)
             Assert.False(form.btnActive.Enabled)
         End Using
     End Sub

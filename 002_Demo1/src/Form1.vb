@@ -154,6 +154,7 @@ Friend Class Form1
 
 
 	Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+		PIODA.PIODA_DriverClose() 'Close PIODA driver before End, which skips Form1_FormClosed
 		End
 	End Sub
 End Class

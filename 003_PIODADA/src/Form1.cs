@@ -45,7 +45,7 @@ namespace PIODA_DA
             }
 
             eTotalBoards.Text = Convert.ToString(wTotalBoards);
-            nudActive.Minimum = 0; nudActive.Maximum = wTotalBoards - 1;
+            nudActive.Minimum = 0; nudActive.Maximum = Math.Max(wTotalBoards - 1, 0);
             eSelectBoard.Text = Convert.ToString(nudActive.Value);
 
             // wSelectBoard is still 0 here, so the first board's address is shown in hex.

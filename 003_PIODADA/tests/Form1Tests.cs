@@ -74,6 +74,7 @@ namespace PIODADA.Tests
             {
                 Assert.Equal(new[] { "Search Card Error!! Error Code:20" }, ShowClosingMessageBoxes(form));
                 Assert.Equal("0", form.eTotalBoards.Text);
+                Assert.Equal("0", form.eSelectBoard.Text);
                 Assert.False(form.btnActive.Enabled);
             }
         }
