@@ -121,7 +121,7 @@ Friend Class Form1
 						' Blocks the UI thread with no timeout until the driver signals the event,
 						' so a Stop click is only handled by the DoEvents calls after the next
 						' interrupt arrives.
-						wWFSReturn = WaitForSingleObject(hEvent, -1)
+						wWFSReturn = WaitForSingleObject(hEvent, INFINITE)
 						List1.Items.Add("(#" & CStr(intWaitCount) & ")   Got Event !!")
 						System.Windows.Forms.Application.DoEvents()
 						List1.Items.Add("  ")
