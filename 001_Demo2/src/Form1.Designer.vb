@@ -25,7 +25,7 @@
 	Public WithEvents Frame2 As System.Windows.Forms.GroupBox
 	Public WithEvents cbCardType As System.Windows.Forms.ComboBox
 	Public WithEvents eSelectBoard As System.Windows.Forms.TextBox
-	Public WithEvents nudActive As System.Windows.Forms.VScrollBar
+	Public WithEvents vsbActive As System.Windows.Forms.VScrollBar
 	Public WithEvents eTotalBoards As System.Windows.Forms.TextBox
 	Public WithEvents Label2 As System.Windows.Forms.Label
 	Public WithEvents Label14 As System.Windows.Forms.Label
@@ -52,7 +52,7 @@
 		Me.Label6 = New System.Windows.Forms.Label
 		Me.cbCardType = New System.Windows.Forms.ComboBox
 		Me.eSelectBoard = New System.Windows.Forms.TextBox
-		Me.nudActive = New System.Windows.Forms.VScrollBar
+		Me.vsbActive = New System.Windows.Forms.VScrollBar
 		Me.eTotalBoards = New System.Windows.Forms.TextBox
 		Me.Label2 = New System.Windows.Forms.Label
 		Me.Label14 = New System.Windows.Forms.Label
@@ -150,7 +150,7 @@
 		Me.Frame1.Controls.Add(Label6)
 		Me.Frame1.Controls.Add(cbCardType)
 		Me.Frame1.Controls.Add(eSelectBoard)
-		Me.Frame1.Controls.Add(nudActive)
+		Me.Frame1.Controls.Add(vsbActive)
 		Me.Frame1.Controls.Add(eTotalBoards)
 		Me.Frame1.Controls.Add(Label2)
 		Me.Frame1.Controls.Add(Label14)
@@ -207,14 +207,14 @@
 		Me.eSelectBoard.TabIndex = 6
 		Me.eSelectBoard.Text = "0"
 		Me.eSelectBoard.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-		Me.nudActive.Cursor = System.Windows.Forms.Cursors.Default
-		Me.nudActive.LargeChange = 1
-		Me.nudActive.Location = New System.Drawing.Point(144, 38)
-		Me.nudActive.Maximum = 32767
-		Me.nudActive.Name = "nudActive"
-		Me.nudActive.Size = New System.Drawing.Size(17, 25)
-		Me.nudActive.TabIndex = 5
-		Me.nudActive.TabStop = True
+		Me.vsbActive.Cursor = System.Windows.Forms.Cursors.Default
+		Me.vsbActive.LargeChange = 1
+		Me.vsbActive.Location = New System.Drawing.Point(144, 38)
+		Me.vsbActive.Maximum = 32767
+		Me.vsbActive.Name = "vsbActive"
+		Me.vsbActive.Size = New System.Drawing.Size(17, 25)
+		Me.vsbActive.TabIndex = 5
+		Me.vsbActive.TabStop = True
 		Me.eTotalBoards.AcceptsReturn = True
 		Me.eTotalBoards.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
 		Me.eTotalBoards.Cursor = System.Windows.Forms.Cursors.IBeam

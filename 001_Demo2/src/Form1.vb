@@ -88,9 +88,9 @@ Friend Class Form1
             End If
 
             eTotalBoards.Text = wTotalBoards
-            nudActive.Minimum = 0
-            nudActive.Maximum = Math.Max(wTotalBoards - 1, 0)
-            eSelectBoard.Text = Str(nudActive.Value)
+            vsbActive.Minimum = 0
+            vsbActive.Maximum = Math.Max(wTotalBoards - 1, 0)
+            eSelectBoard.Text = Str(vsbActive.Value)
             cbxChannel.SelectedIndex = 0
 
             ' wSelectBoard is only set on Output, so this shows the address of board 0.

@@ -51,7 +51,7 @@ Public Class Form1Tests
         Using form As New Form1()
             Assert.Empty(ShowClosingMessageBoxes(form))
             Assert.Equal("2", form.eTotalBoards.Text)
-            Assert.Equal(1, form.nudActive.Maximum)
+            Assert.Equal(1, form.vsbActive.Maximum)
             Assert.Equal(0, CInt(Val(form.eSelectBoard.Text)))
             Assert.Equal("D000", form.tbxBaseAddr.Text)
             Assert.True(form.btnActive.Enabled)
