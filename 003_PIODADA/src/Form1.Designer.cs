@@ -15,7 +15,7 @@ namespace PIODA_DA
         public System.Windows.Forms.TextBox tbxBaseAddr;
         public System.Windows.Forms.Label Label6;
         public System.Windows.Forms.TextBox eSelectBoard;
-        public System.Windows.Forms.VScrollBar nudActive;
+        public System.Windows.Forms.VScrollBar vsbActive;
         public System.Windows.Forms.Button btnActive;
         public System.Windows.Forms.ComboBox cbCardType;
         public System.Windows.Forms.Button btnExit;
@@ -59,7 +59,7 @@ namespace PIODA_DA
             this.tbxBaseAddr = new System.Windows.Forms.TextBox();
             this.Label6 = new System.Windows.Forms.Label();
             this.eSelectBoard = new System.Windows.Forms.TextBox();
-            this.nudActive = new System.Windows.Forms.VScrollBar();
+            this.vsbActive = new System.Windows.Forms.VScrollBar();
             this.btnActive = new System.Windows.Forms.Button();
             this.cbCardType = new System.Windows.Forms.ComboBox();
             this.btnExit = new System.Windows.Forms.Button();
@@ -124,16 +124,16 @@ namespace PIODA_DA
             this.eSelectBoard.Text = "0";
             this.eSelectBoard.TextAlign = System.Windows.Forms.HorizontalAlignment.Right;
             // 
-            // nudActive
+            // vsbActive
             // 
-            this.nudActive.Cursor = System.Windows.Forms.Cursors.Default;
-            this.nudActive.LargeChange = 1;
-            this.nudActive.Location = new System.Drawing.Point(144, 38);
-            this.nudActive.Maximum = 32767;
-            this.nudActive.Name = "nudActive";
-            this.nudActive.Size = new System.Drawing.Size(17, 25);
-            this.nudActive.TabIndex = 5;
-            this.nudActive.TabStop = true;
+            this.vsbActive.Cursor = System.Windows.Forms.Cursors.Default;
+            this.vsbActive.LargeChange = 1;
+            this.vsbActive.Location = new System.Drawing.Point(144, 38);
+            this.vsbActive.Maximum = 32767;
+            this.vsbActive.Name = "vsbActive";
+            this.vsbActive.Size = new System.Drawing.Size(17, 25);
+            this.vsbActive.TabIndex = 5;
+            this.vsbActive.TabStop = true;
             // 
             // btnActive
             // 
@@ -240,7 +240,7 @@ namespace PIODA_DA
             this.Frame1.Controls.Add(this.Label6);
             this.Frame1.Controls.Add(this.cbCardType);
             this.Frame1.Controls.Add(this.eSelectBoard);
-            this.Frame1.Controls.Add(this.nudActive);
+            this.Frame1.Controls.Add(this.vsbActive);
             this.Frame1.Controls.Add(this.eTotalBoards);
             this.Frame1.Controls.Add(this.Label2);
             this.Frame1.Controls.Add(this.Label14);

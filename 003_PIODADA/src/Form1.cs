@@ -45,8 +45,8 @@ namespace PIODA_DA
             }
 
             eTotalBoards.Text = Convert.ToString(wTotalBoards);
-            nudActive.Minimum = 0; nudActive.Maximum = Math.Max(wTotalBoards - 1, 0);
-            eSelectBoard.Text = Convert.ToString(nudActive.Value);
+            vsbActive.Minimum = 0; vsbActive.Maximum = Math.Max(wTotalBoards - 1, 0);
+            eSelectBoard.Text = Convert.ToString(vsbActive.Value);
 
             // wSelectBoard is still 0 here, so the first board's address is shown in hex.
             tbxBaseAddr.Text = Convert.ToString(PIODA.GetBaseAddress(wSelectBoard), 16);

@@ -59,7 +59,7 @@ namespace PIODADA.Tests
             {
                 Assert.Empty(ShowClosingMessageBoxes(form));
                 Assert.Equal("2", form.eTotalBoards.Text);
-                Assert.Equal(1, form.nudActive.Maximum);
+                Assert.Equal(1, form.vsbActive.Maximum);
                 Assert.Equal("0", form.eSelectBoard.Text);
                 Assert.Equal("d100", form.tbxBaseAddr.Text);
                 Assert.True(form.btnActive.Enabled);
